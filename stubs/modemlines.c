@@ -1,0 +1,32 @@
+/* Plain stand-in for a serial port's modem-control lines, which a pseudo-terminal lacks.
+ * Preloaded (LD_PRELOAD), it lets the ioctls TIOCMGET, TIOCMSET, TIOCMBIS and TIOCMBIC
+ * succeed where the device answers ENOTTY (TIOCMGET then reads no line set), so that
+ * Mono's SerialPort.Open works on the robot stand-in's pty. Every other call passes on
+ * unchanged. Built by stubs/robot.sh. */
+#define _GNU_SOURCE
+#include <dlfcn.h>
+#include <errno.h>
+#include <stdarg.h>
+#include <sys/ioctl.h>
+
+int ioctl(int fd, unsigned long request, ...)
+{
+    static int (*real_ioctl)(int, unsigned long, void *);
+    va_list ap;
+    void *arg;
+    int rc;
+
+    va_start(ap, request);
+    arg = va_arg(ap, void *);
+    va_end(ap);
+    if (!real_ioctl)
+        real_ioctl = (int (*)(int, unsigned long, void *))dlsym(RTLD_NEXT, "ioctl");
+    rc = real_ioctl(fd, request, arg);
+    if (rc == -1 && errno == ENOTTY &&
+        (request == TIOCMGET || request == TIOCMSET || request == TIOCMBIS || request == TIOCMBIC)) {
+        if (request == TIOCMGET)
+            *(int *)arg = 0;
+        return 0;
+    }
+    return rc;
+}
