@@ -110,7 +110,7 @@ Partial Class Form1
         '
         'tmr
         '
-        Me.tmr.Enabled = True
+        Me.tmr.Enabled = False
         Me.tmr.Interval = 2000
         '
         'chkEnableAutoRefresh
