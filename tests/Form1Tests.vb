@@ -58,6 +58,7 @@ Public Class Form1Tests
         Using f As Form1 = Shown()
             f.Open.PerformClick()
             Assert.True(f.rs232.IsOpen)
+            Assert.False(f.tmr.Enabled) 'Auto Refresh unticked: nothing is sent unasked
         End Using
     End Sub
 
