@@ -15,8 +15,8 @@ Public Class Form1
     'Recieved Data Event
     Private Sub rs232_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles rs232.DataReceived
         'set theh color on the RX indicator to Yellow Since we are receiving at this point
-        lblRx.BackColor = System.Drawing.Color.Yellow
-        lblTx.BackColor = System.Drawing.Color.Gray
+        Me.BeginInvoke(Sub() lblRx.BackColor = System.Drawing.Color.Yellow)
+        Me.BeginInvoke(Sub() lblTx.BackColor = System.Drawing.Color.Gray)
 
         'Read data in buffer
         sData = rs232.ReadTo("~") + vbCrLf 'This is the ending delimter for the data that is coming in. '~' is a valid character for this.
@@ -26,8 +26,8 @@ Public Class Form1
         SetText(sData) 'Call application defined sub which will write received data via thread safe means
         sData = ""
         'set the color on the RX indicator to Gray Since we are finished receive at this point
-        lblRx.BackColor = System.Drawing.Color.Gray
-        lblTx.BackColor = System.Drawing.Color.Gray
+        Me.BeginInvoke(Sub() lblRx.BackColor = System.Drawing.Color.Gray)
+        Me.BeginInvoke(Sub() lblTx.BackColor = System.Drawing.Color.Gray)
     End Sub
 
     Private Sub Open_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Open.Click
@@ -73,9 +73,9 @@ Public Class Form1
             ' The delegate matches SetText's signature, so the call comes back here on the UI
             ' thread, where InvokeRequired is False.
             Dim d As New SetTextCallback(AddressOf SetText)
-            ' Invoke is synchronous, so the receive thread waits here until the UI thread has
-            ' appended the text.
-            Me.Invoke(d, New Object() {[text]})
+            ' BeginInvoke returns at once, so the receive thread never waits on a UI thread that
+            ' may itself be waiting in rs232.Close for the receive thread.
+            Me.BeginInvoke(d, New Object() {[text]})
         Else
             Me.RxData.Text = (Me.RxData.Text & [text])
             ' Moving the selection to the end lets ScrollToCaret keep the newest reply in view.

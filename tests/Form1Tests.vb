@@ -124,6 +124,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub RepliesStandInTheLogEachOnItsOwnLine()
         Using f As Form1 = Shown()
+            Control.CheckForIllegalCrossThreadCalls = True 'as on Windows under a debugger
             SerialEvents.Watch(f.rs232)
             f.Open.PerformClick()
             f.Send.PerformClick()
@@ -133,6 +134,7 @@ Public Class Form1Tests
             PumpUntil(Function() f.RxData.Text.Contains("GET-TEMP OK"))
             Assert.StartsWith("GET-GPS OK" & vbCrLf & "GET-TEMP OK" & vbCrLf, f.RxData.Text)
             Assert.Equal(f.RxData.TextLength, f.RxData.SelectionStart)
+            Control.CheckForIllegalCrossThreadCalls = False
         End Using
     End Sub
 
